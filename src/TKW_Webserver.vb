@@ -46,7 +46,7 @@ Public Class TKW_Webserver
       End If
 
       If Not IsNothing(ConnThread) Then
-         While ConnThread.ThreadState <> ThreadState.Aborted
+         While ConnThread.IsAlive
             Application.DoEvents()
          End While
       End If
@@ -71,7 +71,7 @@ Public Class TKW_Webserver
       End If
 
       If Not IsNothing(RTDSThread) Then
-         While RTDSThread.ThreadState <> ThreadState.Aborted
+         While RTDSThread.IsAlive
             Application.DoEvents()
          End While
       End If
@@ -84,7 +84,7 @@ Public Class TKW_Webserver
       End If
 
       If Not IsNothing(RTDSThread_Link) Then
-         While RTDSThread_Link.ThreadState <> ThreadState.Aborted
+         While RTDSThread_Link.IsAlive
             Application.DoEvents()
          End While
 
@@ -183,16 +183,16 @@ Public Class TKW_Webserver
       DisplayType = cmbDisplayType.SelectedIndex
 
       With ScoreCourts
-         ' Adds SelectedIndex + 1 entries, so 3 courts gives 4 entries. The list is sized only
-         ' here, at load. TmrCleanCourt_Tick reads entries 0 to Courts - 1, so a court count
-         ' raised after load must not go past this size.
-         For lstl As Integer = 0 To cmbCourts.SelectedIndex
+         ' Adds one entry per item of the Courts list (0 to 10), so every court count that can be
+         ' chosen later has its entries. ScoreCourts is read by court number, TimeOutCourt by
+         ' court number - 1.
+         For lstl As Integer = 0 To cmbCourts.Items.Count - 1
             .Add(New clsRoundScores)
          Next
       End With
 
       With TimeOutCourt
-         For lstl As Integer = 0 To cmbCourts.SelectedIndex
+         For lstl As Integer = 0 To cmbCourts.Items.Count - 1
             .Add(New clsTimeOut)
          Next
       End With
@@ -211,7 +211,7 @@ Public Class TKW_Webserver
       txtPort.Text = GetSetting("TELVERIX", "Common", "Port", "9000")
 
       'ipadres
-      cmbIP.Text = GetSetting("TELVERIX", "Common", "IpAddress", "")
+      cmbIP.Text = GetSetting("TELVERIX", "Common", "IPAddress", "")
       'Link-screen
 
       txtRTDSURL1.Text = GetSetting("TELVERIX", "Common", "RTDS_URL_Link", "")
@@ -410,22 +410,22 @@ Public Class TKW_Webserver
       listener.Close()
       ConnThread.Abort()
       ' Each wait pumps messages with DoEvents, so the form keeps repainting until the thread
-      ' reports Aborted.
-      While ConnThread.ThreadState <> ThreadState.Aborted
+      ' has ended.
+      While ConnThread.IsAlive
          Application.DoEvents()
       End While
 
       RTDSThread.Abort()
-      While RTDSThread.ThreadState <> ThreadState.Aborted
+      While RTDSThread.IsAlive
          Application.DoEvents()
       End While
       RTDSThread_Link.Abort()
 
-      While RTDSThread_Link.ThreadState <> ThreadState.Aborted
+      While RTDSThread_Link.IsAlive
          Application.DoEvents()
       End While
       NDIThread.Abort()
-      While NDIThread.ThreadState <> ThreadState.Aborted
+      While NDIThread.IsAlive
          Application.DoEvents()
       End While
       TKW_MultipleMatches_scroll_public.Close()
@@ -559,7 +559,7 @@ private Function FillIP() As Boolean
    End Sub
 
    Private Sub CmbTimeout_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles cmbTimeout.SelectedIndexChanged
-      SaveSetting("TELVERIX", "Common", "RTDS_Timeout", cmbTimeout.Text)
+      SaveSetting("TELVERIX", "Common", "RTDS_TimeOut", cmbTimeout.Text)
    End Sub
 
 

@@ -413,6 +413,7 @@ Module WorldTaekwondoWebserver
 					stream.Write(data_request, 0, data_request.Length)
 					stream.Close()
 				End Using
+				req.GetResponse().Close()
 				If ShowDataWT Then
 					tkw_webserver_public.txtCommunication.Invoke(Sub() tkw_webserver_public.txtCommunication.AppendText(Now.ToString("HH:mm:ss.fff tt") & "  " & SendUri.ToString & Space(3) & "RTDS LINK" & vbCrLf & Data & vbCrLf))
 
