@@ -234,6 +234,7 @@ Public Class TKW_MultipleMatches_scroll
 
     Private Sub TKW_MultipleMatches_scroll_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Formresizer1.ResizeAllControls(Me, Me.Width, Me.Height)
+        LayoutSize = Me.Size
     End Sub
 
     Private Sub TKW_MultipleMatches_scroll_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
@@ -261,15 +262,17 @@ Public Class TKW_MultipleMatches_scroll
     End Sub
 
     Dim Windowstatus As Integer  ' 0 = Normal, 1 = Minimized, 2 = Maximized
+    Dim LayoutSize As Size       ' the window size the layout was last fitted to
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         ' Maximising or restoring the window does not raise ResizeBegin or ResizeEnd, so
         ' WindowState is polled here instead.
         Timer2.Enabled = False   ' block re-entrancy
 
-        ' The layout is redone only when the window enters Maximized or Normal from a different
-        ' state. Coming back from Minimized counts as a change, while staying minimised never
-        ' triggers it.
-        If (Me.WindowState = FormWindowState.Maximized And Windowstatus <> 2) Or (Me.WindowState = FormWindowState.Normal And Windowstatus <> 0) Then
+        ' The layout is redone when the window enters Maximized or Normal from a different
+        ' state, or when its size has changed since the last layout (under Mono the new size can
+        ' arrive after the new state, and a resize raises no ResizeEnd). Coming back from
+        ' Minimized counts as a change, while staying minimised never triggers it.
+        If (Me.WindowState = FormWindowState.Maximized And Windowstatus <> 2) Or (Me.WindowState = FormWindowState.Normal And Windowstatus <> 0) Or (Me.WindowState <> FormWindowState.Minimized And Me.Size <> LayoutSize) Then
 
             pnlOverview.Hide()
             Application.DoEvents()  'wait until finished
@@ -282,6 +285,7 @@ Public Class TKW_MultipleMatches_scroll
             pnlOverview.Left = 0
             Me.pnlOverview.RootElement.BorderThickness = New System.Windows.Forms.Padding(0, 0, 0, 0)
             Formresizer1.ResizeAllControls(Me, Me.Width, Me.Height)
+            LayoutSize = Me.Size
 
             Application.DoEvents()  'wait until finished
             Me.pnlOverview.ResumeUpdate()

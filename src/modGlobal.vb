@@ -116,15 +116,16 @@ Module modGlobal
                 Try
                     Dim currentcontrol = New ControlInfo
                     If ctrlDict.TryGetValue(thisCtrl.Name.ToString & "/" & Ctrl.Name.ToString, currentcontrol) Then
-                        ' Int truncates each scaled value toward zero before it is applied.
-                        Ctrl.SetBounds(CInt(Int(currentcontrol.left * sgn2)), CInt(Int(currentcontrol.top * sgn1)), CInt(Int(currentcontrol.originalWidth * sgn2)), CInt(Int(currentcontrol.originalHeight * sgn1)))
                         Dim VarFont As System.Drawing.Font = Ctrl.Font
                         ' The font uses the mean of both ratios; height 1.5 and width 1.0 give
                         ' 1.25, so size 10 becomes 12.5, which CInt rounds to 12.
                         Dim multiplier As Single = CSng((sgn1 + sgn2) / 2)
-                        ' If this throws, the Catch below swallows it and the new bounds set above
-                        ' stay in place.
+                        ' The font goes first: a container that scales by font rescales itself when
+                        ' its font changes, and the bounds set below replace that. If this throws,
+                        ' the Catch below swallows it and the control keeps its bounds.
                         Ctrl.Font = New Font(VarFont.FontFamily, CInt(currentcontrol.originalFontSize * multiplier), VarFont.Style)
+                        ' Int truncates each scaled value toward zero before it is applied.
+                        Ctrl.SetBounds(CInt(Int(currentcontrol.left * sgn2)), CInt(Int(currentcontrol.top * sgn1)), CInt(Int(currentcontrol.originalWidth * sgn2)), CInt(Int(currentcontrol.originalHeight * sgn1)))
                     Else
                     End If
                 Catch ex As Exception

@@ -38,6 +38,13 @@ Public Class DisplayTests
                 Assert.True(d.Fight(9).Bottom <= d.pnlOverview.PanelContainer.ClientSize.Height)
             End Sub)
 
+        ' A new window size rescales every panel in proportion, whatever scales by font.
+        Dim before As Size = Run(Function() d.Size)
+        Run(Sub() d.Size = New Size(before.Width \ 2, before.Height \ 2))
+        Dim scale As Double = (before.Width \ 2) / before.Width
+        Assert.True(WaitFor(Function() d.Fight(0).Width = Int(886 * scale)))
+        Assert.Equal({CInt(Int(1008 * scale)), CInt(Int(157 * (before.Height \ 2) / before.Height))}, Run(Function() {d.NextMatch(0).Left, d.Fight(0).Height}))
+
         d = OpenDisplay(0, 8, 2, scrollmode:=1)
         Run(Sub() d.tmrRotate.Interval = 100)
         Assert.True(WaitFor(Function() d.pnlOverview.PanelContainer.VerticalScroll.Value > 0))
@@ -49,7 +56,9 @@ Public Class DisplayTests
         Dim marker As Form = Run(Function()
                                      Dim f As New Form With {.FormBorderStyle = FormBorderStyle.None, .BackColor = Color.FromArgb(255, 0, 255),
                                          .StartPosition = FormStartPosition.Manual, .Location = Point.Empty, .Size = New Size(100, 100), .TopMost = True}
+                                     TKW_MultipleMatches_scroll_public.Dispose()
                                      f.Show()
+                                     f.Refresh()
                                      Return f
                                  End Function)
         Thread.Sleep(300)
