@@ -312,6 +312,8 @@ Module WorldTaekwondoWebserver
 
 	Public Sub CreateRTDSOutput()
 
+		' A thread aborted by Stop RTDS in the middle of a message leaves the flag set.
+		Processing = False
 		Dim run As Boolean = True
 		Dim cpt As Integer
 		Dim Data As String

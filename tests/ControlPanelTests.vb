@@ -72,6 +72,12 @@ Public Class ControlPanelTests
         probe.Start()
         probe.Stop()
         Assert.True(Run(Function() TKW_MultipleMatches_scroll_public.IsDisposed AndAlso panel.cmdStart.Enabled AndAlso Not panel.cmdStop.Enabled))
+
+        ' Start again works, also after a stop in the middle of a message.
+        Processing = True
+        Run(Sub() panel.cmdStart.PerformClick())
+        Post(Match("MATCH_LOADED", 1, "1", 0, 0))
+        Run(Sub() panel.cmdStop.PerformClick())
     End Sub
 
     <Fact>
