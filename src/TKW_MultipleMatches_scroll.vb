@@ -247,6 +247,7 @@ Public Class TKW_MultipleMatches_scroll
         pnlOverview.Left = 0
         Me.pnlOverview.RootElement.BorderThickness = New System.Windows.Forms.Padding(0, 0, 0, 0)
         Formresizer1.ResizeAllControls(Me, Me.Width, Me.Height)
+        LayoutSize = Me.Size
         Application.DoEvents()  'wait until finished
         Me.pnlOverview.ResumeUpdate()
         pnlOverview.Show()

@@ -11,32 +11,20 @@ Namespace NewTek.NDI
 
     Public Class VideoFrame
         Implements IDisposable
-        Private ReadOnly _bufferPtr As IntPtr
-        Private ReadOnly _stride As Integer
+        Public ReadOnly Property BufferPtr As IntPtr
+        Public ReadOnly Property Stride As Integer
         Friend ReadOnly Height As Integer
         Friend ReadOnly FrameTicks As Long
 
         Public Sub New(width As Integer, height As Integer, aspectRatio As Single, frameRateNumerator As Integer, frameRateDenominator As Integer)
-            _stride = width * 4
+            Stride = width * 4
             Me.Height = height
             FrameTicks = TimeSpan.TicksPerSecond * frameRateDenominator \ frameRateNumerator
-            _bufferPtr = Marshal.AllocHGlobal(_stride * height)
+            BufferPtr = Marshal.AllocHGlobal(Stride * height)
         End Sub
 
-        Public ReadOnly Property BufferPtr As IntPtr
-            Get
-                Return _bufferPtr
-            End Get
-        End Property
-
-        Public ReadOnly Property Stride As Integer
-            Get
-                Return _stride
-            End Get
-        End Property
-
         Public Sub Dispose() Implements IDisposable.Dispose
-            Marshal.FreeHGlobal(_bufferPtr)
+            Marshal.FreeHGlobal(BufferPtr)
         End Sub
     End Class
 
