@@ -246,6 +246,7 @@ Public Class TKW_MultipleMatches_scroll
         pnlOverview.Top = 100
         pnlOverview.Left = 0
         Me.pnlOverview.RootElement.BorderThickness = New System.Windows.Forms.Padding(0, 0, 0, 0)
+        pnlOverview.PanelContainer.AutoScrollPosition = Point.Empty   ' as in Timer2_Tick
         Formresizer1.ResizeAllControls(Me, Me.Width, Me.Height)
         LayoutSize = Me.Size
         Application.DoEvents()  'wait until finished
@@ -285,6 +286,9 @@ Public Class TKW_MultipleMatches_scroll
             pnlOverview.Top = 100
             pnlOverview.Left = 0
             Me.pnlOverview.RootElement.BorderThickness = New System.Windows.Forms.Padding(0, 0, 0, 0)
+            ' The hidden panel drops its scroll offset at its next layout, and would then move the
+            ' panels placed before that; dropping it first keeps every court in its own row.
+            pnlOverview.PanelContainer.AutoScrollPosition = Point.Empty
             Formresizer1.ResizeAllControls(Me, Me.Width, Me.Height)
             LayoutSize = Me.Size
 

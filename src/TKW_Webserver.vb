@@ -549,6 +549,7 @@ private Function FillIP() As Boolean
    End Sub
 
    Private Sub CntClose_click(sender As Object, e As EventArgs) Handles cntClose.Click
+      NotifyIcon1.Visible = False
       Me.Close()
    End Sub
 #End Region

@@ -98,8 +98,13 @@ Public Class ControlPanelTests
             End Sub)
         Assert.True(Run(Function() f.Visible AndAlso Not f.NotifyIcon1.Visible))
 
-        Run(Sub() f.cntClose.PerformClick())
-        Assert.True(Run(Function() f.IsDisposed))
+        ' Close from the tray menu, while the form sits in the tray.
+        Run(Sub()
+                f.Hide()
+                f.NotifyIcon1.Visible = True
+                f.cntClose.PerformClick()
+            End Sub)
+        Assert.True(Run(Function() f.IsDisposed AndAlso Not f.NotifyIcon1.Visible))
         ThreadAbort = False
     End Sub
 End Class

@@ -38,12 +38,15 @@ Public Class DisplayTests
                 Assert.True(d.Fight(9).Bottom <= d.pnlOverview.PanelContainer.ClientSize.Height)
             End Sub)
 
-        ' A new window size rescales every panel in proportion, whatever scales by font.
+        ' Maximised, then resized: every panel is rescaled in proportion, whatever scales by font,
+        ' and each court keeps its own row however far the panel was scrolled.
         Dim before As Size = Run(Function() d.Size)
-        Run(Sub() d.Size = New Size(before.Width \ 2, before.Height \ 2))
-        Dim scale As Double = (before.Width \ 2) / before.Width
-        Assert.True(WaitFor(Function() d.Fight(0).Width = Int(886 * scale)))
-        Assert.Equal({CInt(Int(1008 * scale)), CInt(Int(157 * (before.Height \ 2) / before.Height))}, Run(Function() {d.NextMatch(0).Left, d.Fight(0).Height}))
+        For Each size As Size In {New Size(1920, 1080), New Size(before.Width \ 2, before.Height \ 2)}
+            Run(Sub() d.Size = size)
+            Assert.True(WaitFor(Function() d.Fight(0).Width = Int(886 * d.Width / before.Width)))
+            Assert.True(Run(Function() Enumerable.Range(0, 9).All(Function(i) d.Fight(i).Bottom < d.Fight(i + 1).Top)))
+        Next
+        Assert.Equal({CInt(Int(1008 * (before.Width \ 2) / before.Width)), CInt(Int(157 * (before.Height \ 2) / before.Height))}, Run(Function() {d.NextMatch(0).Left, d.Fight(0).Height}))
 
         d = OpenDisplay(0, 8, 2, scrollmode:=1)
         Run(Sub() d.tmrRotate.Interval = 100)

@@ -66,6 +66,7 @@ Module Ui
                        TKW_MultipleMatches_scroll_public.Dispose()
                        TKW_MultipleMatches_scroll_public = New TKW_MultipleMatches_scroll
                        TKW_MultipleMatches_scroll_public.Show()
+                       TKW_MultipleMatches_scroll_public.FormBorderStyle = FormBorderStyle.SizableToolWindow
                        Return TKW_MultipleMatches_scroll_public
                    End Function)
     End Function
