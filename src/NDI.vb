@@ -28,7 +28,7 @@ Module NDI
                             Using g As Graphics = Graphics.FromImage(bitmap)
 
                                 ' copy the screen into the video buffer
-                                g.CopyFromScreen(Screen.AllScreens(UBound(Screen.AllScreens)).Bounds.Left, 0, 0, 0, Destination.Size, CopyPixelOperation.SourceCopy)
+                                g.CopyFromScreen(Screen.AllScreens(UBound(Screen.AllScreens)).Bounds.Left, Destination.Top, 0, 0, Destination.Size, CopyPixelOperation.SourceCopy)
 
                                 g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 

@@ -8,9 +8,9 @@ Public Class TKW_MultipleMatches_scroll
     Public NextMatch As New List(Of pnlNextMatch)
     Public courtnumber As New List(Of Telerik.WinControls.UI.RadLabel)
     ''' <summary>
-    ''' Read once when the form is constructed; if no setting exists it defaults to 2.
+    ''' Read from the saved setting each time the form loads; if no setting exists it defaults to 2.
     ''' </summary>
-    Dim Scrollmode As Integer = GetSetting("TELVERIX", "Common", "Scrollmode", 2)
+    Dim Scrollmode As Integer
     Private Formresizer1 As New FormResizer
 
     ''' <summary>
@@ -135,6 +135,7 @@ Public Class TKW_MultipleMatches_scroll
 
         ' Scrollmode 1 rotates between the first and last courts. Mode 2 holds the fifth panel in
         ' view and mode 3 holds the tenth. Any other value leaves the panel unscrolled.
+        Scrollmode = GetSetting("TELVERIX", "Common", "Scrollmode", 2)
         If Scrollmode = 1 Then
             tmrRotate.Enabled = True
         Else
@@ -200,12 +201,12 @@ Public Class TKW_MultipleMatches_scroll
             If courtselection = 15 Then
                 courtselection = 610
                 If DisplayType = 0 Then
-                    ' The lists always hold ten panels, so Courts - 1 must fall in 0..9.
-                    pnlOverview.PanelContainer.ScrollControlIntoView(Fight(Courts - 1))
+                    ' The last shown court sits at Courts - 1 - CourtOffset of the ten-panel lists.
+                    pnlOverview.PanelContainer.ScrollControlIntoView(Fight(Courts - 1 - CourtOffset))
                 ElseIf DisplayType = 1 Then
-                    pnlOverview.PanelContainer.ScrollControlIntoView(FightBO3(Courts - 1))
+                    pnlOverview.PanelContainer.ScrollControlIntoView(FightBO3(Courts - 1 - CourtOffset))
                 ElseIf DisplayType = 2 Then
-                    pnlOverview.PanelContainer.ScrollControlIntoView(FightPARA(Courts - 1))
+                    pnlOverview.PanelContainer.ScrollControlIntoView(FightPARA(Courts - 1 - CourtOffset))
                 End If
             ElseIf courtselection = 610 Then
                 courtselection = 15

@@ -178,7 +178,7 @@ Public Class TKW_Webserver
       cmbNDI.SelectedIndex = GetSetting("TELVERIX", "Common", "useNDI", 0)
       cmbScalable.SelectedIndex = GetSetting("TELVERIX", "Common", "Scalable", 0)
       ' Setting SelectedIndex above fires the change handlers. Those handlers save the value and
-      ' set Courts and DisplayType, but not Scrolling, so the globals are copied here.
+      ' set Courts, Scrolling and DisplayType; the globals are copied here as well.
       Scrolling = cmbScrolling.SelectedIndex
       DisplayType = cmbDisplayType.SelectedIndex
 
@@ -378,7 +378,7 @@ Public Class TKW_Webserver
       SaveSetting("TELVERIX", "MultipleMatchesDisplay", "Courts", cmbCourts.SelectedIndex)
       modGlobal.Courts = cmbCourts.SelectedIndex
 
-      ' Rotate is recomputed only when the court count changes, not when the scroll mode changes.
+      ' Rotate is recomputed when the court count or the scroll mode changes.
       ' Example: 8 courts with offset 2 leaves 6 shown, so Block or Smooth sets Rotate and the
       ' fixed "Court 1-5" or "Court 6-10" modes clear it.
       Select Case (Courts - CourtOffset) > 5
@@ -405,13 +405,13 @@ Public Class TKW_Webserver
    Private Sub RadButton2_Click(sender As Object, e As EventArgs) Handles cmdStop.Click
       lblClosing.Text = "CLOSING DOWN..."
       lblClosing.Visible = True
-      ' Assumes Start has run, so the listener and the threads exist. cmdStop stays disabled until
-      ' Start enables it.
-      listener.Close()
-      ConnThread.Abort()
+      ' cmdStop stays disabled until Start enables it. The listener and its thread are missing
+      ' when the webserver did not start (port 0, or the port in use).
+      If Not IsNothing(listener) Then listener.Close()
+      If Not IsNothing(ConnThread) Then ConnThread.Abort()
       ' Each wait pumps messages with DoEvents, so the form keeps repainting until the thread
       ' has ended.
-      While ConnThread.IsAlive
+      While Not IsNothing(ConnThread) AndAlso ConnThread.IsAlive
          Application.DoEvents()
       End While
 
@@ -439,6 +439,8 @@ Public Class TKW_Webserver
    Private Sub CmbScrollng_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles cmbScrolling.SelectedIndexChanged
 
       SaveSetting("TELVERIX", "Common", "Scrollmode", cmbScrolling.SelectedIndex)
+      Scrolling = cmbScrolling.SelectedIndex
+      cmbCourts_SelectedIndexChanged(cmbCourts, Nothing)
    End Sub
 
    Private Sub cmbDisplayType_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles cmbDisplayType.SelectedIndexChanged
@@ -522,7 +524,7 @@ private Function FillIP() As Boolean
         cmbIP.Items.Clear()
         For i As Integer = 0 To UBound(Dns.GetHostEntry(strHostName).AddressList)
             ' Keeps only addresses whose text starts with 192.168, 10. or 172.
-            If Dns.GetHostEntry(strHostName).AddressList(i).ToString.Substring(0, 7) = "192.168" Or Dns.GetHostEntry(strHostName).AddressList(i).ToString.Substring(0, 3) = "10." Or Dns.GetHostEntry(strHostName).AddressList(i).ToString.Substring(0, 4) = "172." Then
+            If Dns.GetHostEntry(strHostName).AddressList(i).ToString.StartsWith("192.168") Or Dns.GetHostEntry(strHostName).AddressList(i).ToString.StartsWith("10.") Or Dns.GetHostEntry(strHostName).AddressList(i).ToString.StartsWith("172.") Then
                 cmbIP.Items.Add(Dns.GetHostEntry(strHostName).AddressList(i).ToString)
             End If
         Next

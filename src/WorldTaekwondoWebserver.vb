@@ -38,7 +38,6 @@ Module WorldTaekwondoWebserver
 													Dim MatchInfo As String = ""
 													Dim JSONText As String = ""
 													Dim Courtno As Integer = 0
-													Dim readbuff(2048) As Byte
 													Dim Matchid, Matchround, FightType As Integer
 													Dim JSObj As JObject
 													Dim JSONresult As JObject
@@ -52,8 +51,7 @@ Module WorldTaekwondoWebserver
 													Dim scoreVar As String
 													Dim RTDSCourtno As Integer
 
-													context.Request.InputStream.Read(readbuff, 0, 2048)
-													sData = Replace(System.Text.Encoding.UTF8.GetString(readbuff), Chr(0), "")
+													sData = Replace(New IO.StreamReader(context.Request.InputStream, System.Text.Encoding.UTF8).ReadToEnd, Chr(0), "")
 													Try
 														If ShowDataWT Then
 															tkw_webserver_public.txtCommunication.Invoke(Sub() tkw_webserver_public.txtCommunication.AppendText(Format(Now, "HH:mm:ss.fff tt") & "   Received data: " & sData & vbCrLf & vbCrLf))
@@ -71,11 +69,11 @@ Module WorldTaekwondoWebserver
 													Matchdata = ""
 
 													Try
-														sData = Replace(sData, "/ovr", "")
-														sData = Replace(sData, "?", "|")
-														sData = Replace(sData, "/", "|")
-														sData = Replace(sData, "&", "|")
-														vrdata = Split(sData, "|")
+														s = Replace(sData, "/ovr", "")
+														s = Replace(s, "?", "|")
+														s = Replace(s, "/", "|")
+														s = Replace(s, "&", "|")
+														vrdata = Split(s, "|")
 
 														RTDSData_Link.Add(sData)
 
@@ -95,8 +93,9 @@ Module WorldTaekwondoWebserver
 													Try
 
 														If context.Request.HttpMethod = "POST" Then
-															RTDSData1.Add(sData)
+															' RTDSData2 first: the processing thread reads both once RTDSData1 has an entry.
 															RTDSData2.Add(MatchInfo)
+															RTDSData1.Add(sData)
 														End If
 
 													Catch ex As Exception
@@ -126,6 +125,7 @@ Module WorldTaekwondoWebserver
 												End Function
 			Webserv.ServerStart()
 		Catch ex As Exception
+			tkw_webserver_public.txtCommunication.Invoke(Sub() tkw_webserver_public.txtCommunication.AppendText(Now.ToString("HH:mm:ss.fff tt") & "  Webserver Error:  " & ex.GetBaseException.Message & vbCrLf))
 
 		End Try
 	End Sub

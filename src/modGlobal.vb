@@ -14,7 +14,7 @@ Module modGlobal
         Dim sb As New System.Text.StringBuilder
         sb.Append("")
         For idx As Integer = 0 To Net.Dns.GetHostEntry(hostName).AddressList.GetUpperBound(0)
-            If (Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().Substring(0, 7) = "192.168" Or Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().Substring(0, 3) = "10." Or Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().Substring(0, 4) = "172.") Then
+            If (Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().StartsWith("192.168") Or Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().StartsWith("10.") Or Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().StartsWith("172.")) Then
                 sb.Append(Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString())
                 Exit For
             End If

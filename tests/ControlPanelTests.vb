@@ -19,7 +19,7 @@ Public Class ControlPanelTests
                 first.Show()
                 first.cmbCourts.SelectedIndex = 8
                 first.cmbCourtOffset.SelectedIndex = 2
-                first.cmbScrolling.SelectedIndex = 3
+                first.cmbScrolling.SelectedIndex = 1
                 first.cmbDisplayType.SelectedIndex = 2
                 first.cmbNDI.SelectedIndex = 1
                 first.cmbScalable.SelectedIndex = 1
@@ -31,6 +31,7 @@ Public Class ControlPanelTests
                 first.txtRTDSPort1.Text = "9200"
                 first.RadButton4.PerformClick()
                 first.Dispose()
+                Rotate = False
             End Sub)
         Dim second As TKW_Webserver = Run(Function()
                                               Dim f As New TKW_Webserver
@@ -40,7 +41,8 @@ Public Class ControlPanelTests
         Run(Sub()
                 Assert.Equal("8", second.cmbCourts.Text)
                 Assert.Equal("2", second.cmbCourtOffset.Text)
-                Assert.Equal("Court 6-10", second.cmbScrolling.Text)
+                Assert.Equal("Smooth", second.cmbScrolling.Text)
+                Assert.True(Rotate)
                 Assert.Equal("Para", second.cmbDisplayType.Text)
                 Assert.Equal("Yes", second.cmbNDI.Text)
                 Assert.Equal(1, second.cmbScalable.SelectedIndex)
@@ -49,6 +51,9 @@ Public Class ControlPanelTests
                 Assert.Equal("500", second.cmbTimeout.Text)
                 Assert.Equal("http://127.0.0.1", second.txtRTDSURL1.Text)
                 Assert.Equal("9200", second.txtRTDSPort1.Text)
+                ' Six courts shown: a fixed scroll mode ends the rotation.
+                second.cmbScrolling.SelectedIndex = 3
+                Assert.Equal({0, 3}, {CInt(Rotate), Scrolling})
                 second.Dispose()
             End Sub)
     End Sub
@@ -78,6 +83,16 @@ Public Class ControlPanelTests
         Run(Sub() panel.cmdStart.PerformClick())
         Post(Match("MATCH_LOADED", 1, "1", 0, 0))
         Run(Sub() panel.cmdStop.PerformClick())
+
+        ' Stop also works when the listener could not start, here on a port in use.
+        probe.Start()
+        ConnThread = Nothing
+        Run(Sub()
+                panel.cmdStart.PerformClick()
+                panel.cmdStop.PerformClick()
+            End Sub)
+        probe.Stop()
+        Assert.True(Run(Function() panel.cmdStart.Enabled))
     End Sub
 
     <Fact>

@@ -50,7 +50,8 @@ Public Class DisplayTests
 
         d = OpenDisplay(0, 8, 2, scrollmode:=1)
         Run(Sub() d.tmrRotate.Interval = 100)
-        Assert.True(WaitFor(Function() d.pnlOverview.PanelContainer.VerticalScroll.Value > 0))
+        ' Smooth rotates to the last shown court, court 8, with no blank panel after it.
+        Assert.True(WaitFor(Function() d.Fight(5).Bottom <= d.pnlOverview.PanelContainer.ClientSize.Height AndAlso d.Fight(6).Bottom > d.pnlOverview.PanelContainer.ClientSize.Height))
         Assert.True(WaitFor(Function() d.pnlOverview.PanelContainer.VerticalScroll.Value = 0))
     End Sub
 

@@ -17,10 +17,13 @@ Public Class ReceiveTests
         Try
             Dim message As String = Match("MATCH_LOADED", 1, "1", 0, 0)
             Assert.Equal("Ok", Upload("http://127.0.0.1:9311/", message))
+            ' A body longer than one read arrives whole.
+            Dim longMessage As String = Match("MATCH_UPDATE", 1, "1", 0, 0, extra:=",""note"":""" & New String("x"c, 3000) & """")
+            Assert.Equal("Ok", Upload("http://127.0.0.1:9311/", longMessage))
             Run(Sub() panel.ToggleData.Value = True)
             Assert.Equal("Ok", Upload("http://127.0.0.1:9311/", "second"))
 
-            Assert.Equal({message, "second"}, RTDSData1)
+            Assert.Equal({message, longMessage, "second"}, RTDSData1)
             Dim log As String = Run(Function() panel.txtCommunication.Text)
             Assert.Contains("Received data from TP4webserver", log)
             Assert.Contains("Received data: second", log)

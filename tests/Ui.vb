@@ -57,7 +57,6 @@ Module Ui
 
     ''' <summary>Opens a fresh display window, as Start RTDS does, for the given settings.</summary>
     Public Function OpenDisplay(type As Integer, courts As Integer, offset As Integer, Optional scrollmode As Integer = 0) As TKW_MultipleMatches_scroll
-        SaveSetting("TELVERIX", "Common", "Scrollmode", scrollmode)
         ShowPanel()
         Return Run(Function()
                        DisplayType = type
@@ -65,6 +64,8 @@ Module Ui
                        CourtOffset = offset
                        TKW_MultipleMatches_scroll_public.Dispose()
                        TKW_MultipleMatches_scroll_public = New TKW_MultipleMatches_scroll
+                       ' The scroll mode may be chosen after the display was created, as at the first start.
+                       SaveSetting("TELVERIX", "Common", "Scrollmode", scrollmode)
                        TKW_MultipleMatches_scroll_public.Show()
                        TKW_MultipleMatches_scroll_public.FormBorderStyle = FormBorderStyle.SizableToolWindow
                        Return TKW_MultipleMatches_scroll_public
