@@ -9,14 +9,8 @@ Imports Newtonsoft.Json.Linq
 Module WorldTaekwondoWebserver
 	Public Sub WTConnectionDetail()
 		Dim Port As String
-		Dim WebserverIP As String
 		Dim Webserv As Webserver.SimpleWebServer
 		Dim ReturnString As String
-		Dim ExtIP As String
-
-		Dim thr01 As Thread
-
-		WebserverIP = Dns.GetHostName
 
 		ReturnString = ""
 		Try
@@ -29,27 +23,8 @@ Module WorldTaekwondoWebserver
 
 			AddHandler Webserv.RequestReceived, Function(sender As Object, context As System.Net.HttpListenerContext) As Boolean
 													Dim sData As String = ""
-													Dim si As Integer
-													Dim i As Integer
-													Dim sMatchInfo As String
-													Dim sTypeID As String
 													Dim s As String
-													Dim Matchdata As String
 													Dim MatchInfo As String = ""
-													Dim JSONText As String = ""
-													Dim Courtno As Integer = 0
-													Dim Matchid, Matchround, FightType As Integer
-													Dim JSObj As JObject
-													Dim JSONresult As JObject
-													Dim JSATTRIBUTES As JObject
-													Dim sHomeVar As String
-													Dim sAwayVar As String
-													Dim htVar As String
-													Dim atVar As String
-													Dim timeVar As String
-													Dim CourtStr As String
-													Dim scoreVar As String
-													Dim RTDSCourtno As Integer
 
 													sData = Replace(New IO.StreamReader(context.Request.InputStream, System.Text.Encoding.UTF8).ReadToEnd, Chr(0), "")
 													Try
@@ -64,9 +39,7 @@ Module WorldTaekwondoWebserver
 													End Try
 													'TEXT=> {"NEXTMATCH":{"venueNo": 1, "attributes": {}}}
 
-													si = 0
 													s = ""
-													Matchdata = ""
 
 													Try
 														s = Replace(sData, "/ovr", "")
@@ -77,8 +50,6 @@ Module WorldTaekwondoWebserver
 
 														RTDSData_Link.Add(sData)
 
-
-														s = vrdata(0)
 
 														If vrdata.Count > 1 Then
 															MatchInfo = vrdata(1)
@@ -315,20 +286,18 @@ Module WorldTaekwondoWebserver
 		' A thread aborted by Stop RTDS in the middle of a message leaves the flag set.
 		Processing = False
 		Dim run As Boolean = True
-		Dim cpt As Integer
 		Dim Data As String
 		Dim Data2 As String
 
 		Do Until run = False
 
-			cpt = 0
 			If RTDSData1.Count > 0 Then
 				If Processing = False Then
 					Processing = True
 					Data = RTDSData1(0)
 					Data2 = RTDSData2(0)
 					Try
-						Dim mresult = Process_MatchResult(Data, Data2)
+						Process_MatchResult(Data, Data2)
 					Catch ex As Exception
 
 					End Try
@@ -354,9 +323,6 @@ Module WorldTaekwondoWebserver
 	Public Sub CreateRTDSOutput_Link()
 
 		Dim run As Boolean = True
-		Dim cpt As Integer
-		Dim Data As String
-		Dim Data2 As String
 
 		Do Until run = False
 
@@ -443,31 +409,24 @@ Module WorldTaekwondoWebserver
 		Dim JSON As String
 		Dim JSObj As JObject
 		Dim JSONresult As Integer
-		Dim JSATTRIBUTES As JObject
 		Dim RTDSCourtno As Integer
-		Dim CourtStr As String
 		Dim matchno As Integer
 		Dim sMatchID As String
 		Dim iScoreHome As Integer
 		Dim iScoreAway As Integer
-		Dim matchfound As Boolean
 
 		Dim FightType As Integer
 		Dim CourtOther As Integer
 		Dim i As Integer
 		Dim s As String
-		Dim Record_Info As Boolean
 
 		JSON = ""
 		RTDSCourtno = 0
-		CourtStr = ""
 		sMatchID = ""
 		matchno = 0
 		iScoreHome = 0
 		iScoreAway = 0
-		matchfound = False
 		i = 0
-		Record_Info = False
 		CourtOther = 0
 		JSONresult = 0
 
