@@ -408,7 +408,7 @@ Module WorldTaekwondoWebserver
 	Private Function Process_MatchResult(Matchdata As String, Optional addinfo As String = "") As Boolean
 		Dim JSON As String
 		Dim JSObj As JObject
-		Dim JSONresult As Integer
+		Dim Rules As Integer
 		Dim RTDSCourtno As Integer
 		Dim matchno As Integer
 		Dim sMatchID As String
@@ -416,7 +416,7 @@ Module WorldTaekwondoWebserver
 		Dim iScoreAway As Integer
 
 		Dim FightType As Integer
-		Dim CourtOther As Integer
+		Dim PanelIndex As Integer
 		Dim i As Integer
 		Dim s As String
 
@@ -427,8 +427,8 @@ Module WorldTaekwondoWebserver
 		iScoreHome = 0
 		iScoreAway = 0
 		i = 0
-		CourtOther = 0
-		JSONresult = 0
+		PanelIndex = 0
+		Rules = 0
 
 		FightType = 0
 
@@ -453,7 +453,7 @@ Module WorldTaekwondoWebserver
 
 			Try
 				RTDSCourtno = CInt(JSObj("attributes")("courtNo").ToString)           'venue
-				sMatchID = CStr(JSObj("attributes")("matchId").ToString)
+				sMatchID = JSObj("attributes")("matchId").ToString
 			Catch ex As Exception
 				If Not addinfo = "" Then
 					sMatchID = addinfo
@@ -473,7 +473,7 @@ Module WorldTaekwondoWebserver
 				Return False
 			End If
 
-			CourtOther = RTDSCourtno - 1 - CourtOffset
+			PanelIndex = RTDSCourtno - 1 - CourtOffset
 
 
 			If InStr(Matchdata, "MATCH_LOADED") Then
@@ -489,16 +489,16 @@ Module WorldTaekwondoWebserver
 			End If
 
 			Try
-				JSONresult = CInt(JSObj("attributes")("rules").ToString)           'number of rounds, allways 3
+				Rules = CInt(JSObj("attributes")("rules").ToString)           '0: totals from the score, 1: from round wins
 			Catch ex As Exception
 
 			End Try
 
 			If DisplayType = 0 Then
-				Dim PanelRegular As pnlCourtFightRegular = TKW_MultipleMatches_scroll_public.Fight(CourtOther)
+				Dim PanelRegular As pnlCourtFightRegular = TKW_MultipleMatches_scroll_public.Fight(PanelIndex)
 
-				Dim GoldEN As Integer = CInt(JSONresult = 1)           ':(jsonresult= 3)
-				If GoldEN And InStr(Matchdata, "INTERMEDIATE") Then
+				Dim RoundWinRules As Boolean = (Rules = 1)
+				If RoundWinRules And InStr(Matchdata, "INTERMEDIATE") Then
 					Dim HomeType As String = JSObj("attributes")("result")("homeType").ToString           'WIN or SCORE
 					Dim AwayType As String = JSObj("attributes")("result")("awayType").ToString           'WIN or SCORE
 					If HomeType = "WIN" Then
@@ -679,7 +679,7 @@ Module WorldTaekwondoWebserver
 					End Try
 				End If
 
-				If JSONresult = 0 Then
+				If Rules = 0 Then
 					Try
 						PanelRegular.lblScoreBlue_Total.Invoke(Sub() PanelRegular.lblScoreBlue_Total.Text = iScoreHome.ToString)
 					Catch ex As Exception
@@ -704,11 +704,11 @@ Module WorldTaekwondoWebserver
 				End Try
 				Return True
 			ElseIf DisplayType = 1 Then
-				Dim PanelBO3 As pnlCourtFightBO3 = TKW_MultipleMatches_scroll_public.FightBO3(CourtOther)
+				Dim PanelBO3 As pnlCourtFightBO3 = TKW_MultipleMatches_scroll_public.FightBO3(PanelIndex)
 
 
-				Dim GoldEN As Integer = CInt(JSONresult = 1)           ':(jsonresult= 3)
-				If GoldEN And InStr(Matchdata, "INTERMEDIATE") Then
+				Dim RoundWinRules As Boolean = (Rules = 1)
+				If RoundWinRules And InStr(Matchdata, "INTERMEDIATE") Then
 					Dim HomeType As String = JSObj("attributes")("result")("homeType").ToString           'WIN or SCORE
 					Dim AwayType As String = JSObj("attributes")("result")("awayType").ToString           'WIN or SCORE
 					If HomeType = "WIN" Then
@@ -730,10 +730,7 @@ Module WorldTaekwondoWebserver
 
 				End If
 
-				Dim UNCONFIRMED As Integer = CInt(JSONresult = 1)           ':(jsonresult= 3)
-				If UNCONFIRMED And InStr(Matchdata, "UNCONFIRMED") Then
-					Dim HOMESCORE = CInt(JSObj("attributes")("score")("home").ToString)
-					Dim AWAYSCORE As Integer = CInt(JSObj("attributes")("score")("away").ToString)
+				If RoundWinRules And InStr(Matchdata, "UNCONFIRMED") Then
 					Return False
 				End If
 
@@ -874,7 +871,7 @@ Module WorldTaekwondoWebserver
 
 				Return True
 			ElseIf DisplayType = 2 Then
-				Dim PanelPara As pnlCourtFightPara = TKW_MultipleMatches_scroll_public.FightPARA(CourtOther)
+				Dim PanelPara As pnlCourtFightPara = TKW_MultipleMatches_scroll_public.FightPARA(PanelIndex)
 
 				Try
 					TKW_MultipleMatches_scroll_public.lblEvent.Invoke(Sub() TKW_MultipleMatches_scroll_public.lblEvent.Text = JSObj("attributes")("eventName").ToString)
@@ -978,7 +975,7 @@ Module WorldTaekwondoWebserver
 
 				End If
 
-				If JSONresult = 0 Then
+				If Rules = 0 Then
 					Try
 						PanelPara.lblScoreBlue_Total.Invoke(Sub() PanelPara.lblScoreBlue_Total.Text = iScoreHome.ToString)
 					Catch ex As Exception
@@ -1027,9 +1024,9 @@ Module WorldTaekwondoWebserver
 			sMatchID = Mid(DaedoConfigured(2), InStrRev(DaedoConfigured(2), ":") + 1)
 
 			matchno = CInt(Mid(DaedoConfigured(4), InStrRev(DaedoConfigured(4), ":") + 1))
-			Dim CourtOther1 As Integer = RTDSCourtno - 1 - CourtOffset
+			PanelIndex = RTDSCourtno - 1 - CourtOffset
 
-			Dim PanelNext As pnlNextMatch = TKW_MultipleMatches_scroll_public.NextMatch(CourtOther1)
+			Dim PanelNext As pnlNextMatch = TKW_MultipleMatches_scroll_public.NextMatch(PanelIndex)
 
 			If matchno = 1 Then
 				clear_matches(RTDSCourtno)
