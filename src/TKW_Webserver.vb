@@ -266,12 +266,12 @@ Public Class TKW_Webserver
    End Sub
 
 
-   Private Sub txtPoort_LostFocus(sender As Object, e As EventArgs) Handles txtPort.LostFocus
+   Private Sub txtPort_LostFocus(sender As Object, e As EventArgs) Handles txtPort.LostFocus
       SaveSetting("TELVERIX", "Common", "Port", txtPort.Text)
    End Sub
 
 
-   Private Sub RadButton1_Click(sender As Object, e As EventArgs) Handles cmdStart.Click
+   Private Sub cmdStart_Click(sender As Object, e As EventArgs) Handles cmdStart.Click
       'Loading screen RTDS
       lblClosing.Text = "STARTING..."
       lblClosing.Visible = True
@@ -402,7 +402,7 @@ Public Class TKW_Webserver
    ''' </summary>
    ''' <param name="sender"></param>
    ''' <param name="e"></param>
-   Private Sub RadButton2_Click(sender As Object, e As EventArgs) Handles cmdStop.Click
+   Private Sub cmdStop_Click(sender As Object, e As EventArgs) Handles cmdStop.Click
       lblClosing.Text = "CLOSING DOWN..."
       lblClosing.Visible = True
       ' cmdStop stays disabled until Start enables it. The listener and its thread are missing
@@ -436,7 +436,7 @@ Public Class TKW_Webserver
 
    End Sub
 
-   Private Sub CmbScrollng_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles cmbScrolling.SelectedIndexChanged
+   Private Sub CmbScrolling_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles cmbScrolling.SelectedIndexChanged
 
       SaveSetting("TELVERIX", "Common", "Scrollmode", cmbScrolling.SelectedIndex)
       Scrolling = cmbScrolling.SelectedIndex
@@ -452,7 +452,7 @@ Public Class TKW_Webserver
    ''' </summary>
    ''' <param name="sender"></param>
    ''' <param name="e"></param>
-   Private Sub RadButton3_Click(sender As Object, e As EventArgs) Handles cmdHide.Click
+   Private Sub cmdHide_Click(sender As Object, e As EventArgs) Handles cmdHide.Click
       ' The current state is taken from the button text, so both captions must stay exactly as
       ' written here.
       If cmdHide.Text = "Hide RTDS" Then
@@ -490,7 +490,7 @@ Public Class TKW_Webserver
    ''' </summary>
    ''' <param name="sender"></param>
    ''' <param name="e"></param>
-   Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+   Private Sub TKW_Webserver_Resize(sender As Object, e As EventArgs) Handles Me.Resize
       ' Minimizing hides the form and shows the tray icon. Double-clicking the icon or choosing
       ' Open restores it.
       If Me.WindowState = FormWindowState.Minimized Then

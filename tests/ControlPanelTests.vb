@@ -101,7 +101,7 @@ Public Class ControlPanelTests
         ' the form has a window, and the handlers are driven as the tray would.
         Dim f As TKW_Webserver = Run(Function() New TKW_Webserver With {.WindowState = FormWindowState.Minimized})
         Dim handler = Sub(name As String) GetType(TKW_Webserver).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
-        Run(Sub() handler("Form1_Resize"))
+        Run(Sub() handler("TKW_Webserver_Resize"))
         Assert.True(Run(Function() Not f.Visible AndAlso f.NotifyIcon1.Visible))
         Run(Sub() f.cntOpen.PerformClick())
         Assert.True(Run(Function() f.Visible AndAlso f.WindowState = FormWindowState.Normal AndAlso Not f.NotifyIcon1.Visible))
