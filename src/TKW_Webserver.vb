@@ -172,7 +172,7 @@ Public Class TKW_Webserver
       cmbCourts.SelectedIndex = GetSetting("TELVERIX", "MultipleMatchesDisplay", "Courts", 3)
       ' The offset is stored as text, so it is looked up by its text. FindStringExact gives -1
       ' when the saved value is not in 0 to 4.
-      cmbCourtOffset.SelectedIndex = cmbCourtOffset.FindStringExact(GetSetting("TELVERIX", "MultipleMatchesDisplay", "CourtOffset", "0").ToString)
+      cmbCourtOffset.SelectedIndex = cmbCourtOffset.FindStringExact(GetSetting("TELVERIX", "MultipleMatchesDisplay", "CourtOffset", "0"))
       cmbScrolling.SelectedIndex = GetSetting("TELVERIX", "Common", "Scrollmode", 1)
       cmbDisplayType.SelectedIndex = GetSetting("TELVERIX", "Common", "DisplayType", 0)
       cmbNDI.SelectedIndex = GetSetting("TELVERIX", "Common", "useNDI", 0)
@@ -308,7 +308,7 @@ Public Class TKW_Webserver
       ' The location is set on the target screen before maximizing. A maximized window fills the
       ' monitor it is on.
       If Scalable = 0 Then
-         TKW_MultipleMatches_scroll_public.Location = targetScreen.Bounds.Location + New Point(0, 0)
+         TKW_MultipleMatches_scroll_public.Location = targetScreen.Bounds.Location
          TKW_MultipleMatches_scroll_public.FormBorderStyle = Windows.Forms.FormBorderStyle.None
 
          TKW_MultipleMatches_scroll_public.WindowState = FormWindowState.Maximized
@@ -362,8 +362,8 @@ Public Class TKW_Webserver
       lblQueue.Text = "Queue: " & RTDSData1.Count
 
       ' Scrolling settings matter only when more than 5 courts remain after the offset.
-      cmbScrolling.Visible = IIf((Courts - CourtOffset) > 5, True, False)
-      RadLabel3.Visible = IIf((Courts - CourtOffset) > 5, True, False)
+      cmbScrolling.Visible = (Courts - CourtOffset) > 5
+      RadLabel3.Visible = (Courts - CourtOffset) > 5
 
    End Sub
 
