@@ -12,7 +12,6 @@ Module modGlobal
     Function GetLocalIP() As String
         Dim hostName As String = Net.Dns.GetHostName()
         Dim sb As New System.Text.StringBuilder
-        sb.Append("")
         For idx As Integer = 0 To Net.Dns.GetHostEntry(hostName).AddressList.GetUpperBound(0)
             If (Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().StartsWith("192.168") Or Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().StartsWith("10.") Or Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString().StartsWith("172.")) Then
                 sb.Append(Net.Dns.GetHostEntry(hostName).AddressList(idx).ToString())
@@ -75,9 +74,9 @@ Module modGlobal
                         Dim controlinfo = New ControlInfo
                         ' An existing key keeps its first recorded values, so calling this again
                         ' does not overwrite the originals.
-                        If ctrlDict.TryGetValue(thisCtrl.Name.ToString & "/" & Ctrl.Name.ToString, controlinfo) Then
+                        If ctrlDict.TryGetValue(thisCtrl.Name & "/" & Ctrl.Name, controlinfo) Then
                         Else
-                            controlinfo.Parent = (thisCtrl.Name.ToString)
+                            controlinfo.Parent = thisCtrl.Name
                             controlinfo.name = Ctrl.Name
                             controlinfo.top = Ctrl.Top
                             controlinfo.left = Ctrl.Left
@@ -102,12 +101,12 @@ Module modGlobal
         End Sub
 
         Public Sub ResizeAllControls(ByVal thisCtrl As Control, ByVal FormWidth As Integer, ByVal FormHeight As Integer)
-            Dim sgn1, sgn2 As Double
+            Dim heightRatio, widthRatio As Double
             If (Me.originalHeight = -1 Or Me.originalWidth = -1) Then Exit Sub
             ' For example, an 800x600 original resized to 1200x900 gives 1.5 on both axes, so a
             ' control at left 100 with width 200 moves to 150 with width 300.
-            sgn1 = FormHeight / Me.originalHeight
-            sgn2 = FormWidth / Me.originalWidth
+            heightRatio = FormHeight / Me.originalHeight
+            widthRatio = FormWidth / Me.originalWidth
             For Each Ctrl As Control In thisCtrl.Controls
                 '*************************************************************
                 ' GET THE CONTROL STORED FROM THE COLLECTION USING ITS NAME AS
@@ -115,17 +114,17 @@ Module modGlobal
                 ' *************************************************************
                 Try
                     Dim currentcontrol = New ControlInfo
-                    If ctrlDict.TryGetValue(thisCtrl.Name.ToString & "/" & Ctrl.Name.ToString, currentcontrol) Then
+                    If ctrlDict.TryGetValue(thisCtrl.Name & "/" & Ctrl.Name, currentcontrol) Then
                         Dim VarFont As System.Drawing.Font = Ctrl.Font
                         ' The font uses the mean of both ratios; height 1.5 and width 1.0 give
                         ' 1.25, so size 10 becomes 12.5, which CInt rounds to 12.
-                        Dim multiplier As Single = CSng((sgn1 + sgn2) / 2)
+                        Dim multiplier As Single = CSng((heightRatio + widthRatio) / 2)
                         ' The font goes first: a container that scales by font rescales itself when
                         ' its font changes, and the bounds set below replace that. If this throws,
                         ' the Catch below swallows it and the control keeps its bounds.
                         Ctrl.Font = New Font(VarFont.FontFamily, CInt(currentcontrol.originalFontSize * multiplier), VarFont.Style)
                         ' Int truncates each scaled value toward zero before it is applied.
-                        Ctrl.SetBounds(CInt(Int(currentcontrol.left * sgn2)), CInt(Int(currentcontrol.top * sgn1)), CInt(Int(currentcontrol.originalWidth * sgn2)), CInt(Int(currentcontrol.originalHeight * sgn1)))
+                        Ctrl.SetBounds(CInt(Int(currentcontrol.left * widthRatio)), CInt(Int(currentcontrol.top * heightRatio)), CInt(Int(currentcontrol.originalWidth * widthRatio)), CInt(Int(currentcontrol.originalHeight * heightRatio)))
                     Else
                     End If
                 Catch ex As Exception
