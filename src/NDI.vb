@@ -6,7 +6,7 @@ Imports System.Drawing
 Module NDI
 
     Public Sub CreateNDI()
-        Dim m_processExit As Boolean = True
+        Dim run As Boolean = True
 
         ' Receivers list this source as TELVERIX; leaving the Using block removes it from the
         ' network.
@@ -19,7 +19,7 @@ Module NDI
             ' create a video frame at 16:9 and RGBA 8 bits-per-channel
             Using ndiVideoFrame As New VideoFrame(screenWidth, screenHeight, 16 / 9, 10000, 1001)
                 Dim Destination As Rectangle = Screen.AllScreens(UBound(Screen.AllScreens)).Bounds
-                Do While m_processExit = True
+                Do While run = True
                     If useNDI = 1 Then
                         ' The bitmap wraps the frame's own buffer and stride, so drawing into it
                         ' fills the frame without a copy.
@@ -28,7 +28,7 @@ Module NDI
                             Using g As Graphics = Graphics.FromImage(bitmap)
 
                                 ' copy the screen into the video buffer
-                                g.CopyFromScreen(Screen.AllScreens(UBound(Screen.AllScreens)).Bounds.Left, Destination.Top, 0, 0, Destination.Size, CopyPixelOperation.SourceCopy)
+                                g.CopyFromScreen(Destination.Left, Destination.Top, 0, 0, Destination.Size, CopyPixelOperation.SourceCopy)
 
                                 g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
@@ -51,7 +51,7 @@ Module NDI
                     ' ThreadAbort is read once per pass, so the loop ends only after the current
                     ' capture and send.
                     If ThreadAbort Then
-                        m_processExit = False
+                        run = False
                     End If
                 Loop
             End Using
