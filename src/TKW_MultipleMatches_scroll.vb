@@ -225,12 +225,12 @@ Public Class TKW_MultipleMatches_scroll
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Adding 100 and taking two digits zero-pads the value, e.g. hour 7 gives "107" and then
         ' "07".
-        Dim a As String = (Now.Hour + 100).ToString.Substring(1, 2) + "h" + (Now.Minute + 100).ToString.Substring(1, 2)
+        Dim clock As String = (Now.Hour + 100).ToString.Substring(1, 2) + "h" + (Now.Minute + 100).ToString.Substring(1, 2)
         ' The DayOfWeek enum name is used, so the day shows in English whatever the culture.
-        Dim tx As String = DateTime.Today.DayOfWeek.ToString
-        Dim txx As String = Format(Today, "MM-dd-yyyy")
+        Dim dayName As String = DateTime.Today.DayOfWeek.ToString
+        Dim dateText As String = Format(Today, "MM-dd-yyyy")
 
-        lblDateTime.Text = a + Space(1) + tx + Space(1) + txx
+        lblDateTime.Text = clock + Space(1) + dayName + Space(1) + dateText
     End Sub
 
     Private Sub TKW_MultipleMatches_scroll_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -264,7 +264,7 @@ Public Class TKW_MultipleMatches_scroll
         Application.DoEvents()  'wait until finished
     End Sub
 
-    Dim Windowstatus As Integer  ' 0 = Normal, 1 = Minimized, 2 = Maximized
+    Dim Windowstatus As FormWindowState  ' the state seen at the last tick
     Dim LayoutSize As Size       ' the window size the layout was last fitted to
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         ' Maximising or restoring the window does not raise ResizeBegin or ResizeEnd, so
@@ -275,7 +275,7 @@ Public Class TKW_MultipleMatches_scroll
         ' state, or when its size has changed since the last layout (under Mono the new size can
         ' arrive after the new state, and a resize raises no ResizeEnd). Coming back from
         ' Minimized counts as a change, while staying minimised never triggers it.
-        If (Me.WindowState = FormWindowState.Maximized And Windowstatus <> 2) Or (Me.WindowState = FormWindowState.Normal And Windowstatus <> 0) Or (Me.WindowState <> FormWindowState.Minimized And Me.Size <> LayoutSize) Then
+        If (Me.WindowState = FormWindowState.Maximized And Windowstatus <> FormWindowState.Maximized) Or (Me.WindowState = FormWindowState.Normal And Windowstatus <> FormWindowState.Normal) Or (Me.WindowState <> FormWindowState.Minimized And Me.Size <> LayoutSize) Then
 
             pnlOverview.Hide()
             Application.DoEvents()  'wait until finished
@@ -305,11 +305,11 @@ Public Class TKW_MultipleMatches_scroll
         If Me.WindowState = FormWindowState.Maximized Then
             ' The state is recorded after any relayout so that the next tick acts only on a
             ' further change.
-            Windowstatus = 2
+            Windowstatus = FormWindowState.Maximized
         ElseIf Me.WindowState = FormWindowState.Normal Then
-            Windowstatus = 0
+            Windowstatus = FormWindowState.Normal
         ElseIf Me.WindowState = FormWindowState.Minimized Then
-            Windowstatus = 1
+            Windowstatus = FormWindowState.Minimized
         End If
 
         Timer2.Enabled = True
