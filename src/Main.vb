@@ -1,7 +1,7 @@
 Imports TP4Resources
 Module Main
     'open webserver sub
-    Public Sub w()
+    Public Sub OpenWebserver()
 
         ' Uses the form's default instance, so repeated calls reuse one window.
         tkw_webserver_public.Show()

@@ -78,13 +78,13 @@ Module WorldTaekwondoWebserver
 													'Send  response to TP4Webserver
 													ReturnString = "Ok"
 
-													Dim ResponeseData As Byte() = Text.Encoding.Default.GetBytes(ReturnString)
+													Dim ResponseData As Byte() = Text.Encoding.Default.GetBytes(ReturnString)
 
 													With context.Response
 														.StatusCode = 200
 														.ContentType = "text/html"
-														.ContentLength64 = ResponeseData.Length
-														.OutputStream.Write(ResponeseData, 0, ResponeseData.Length)
+														.ContentLength64 = ResponseData.Length
+														.OutputStream.Write(ResponseData, 0, ResponseData.Length)
 														.OutputStream.Flush()
 														.OutputStream.Close()
 													End With
