@@ -302,15 +302,9 @@ Public Class TKW_MultipleMatches_scroll
 
 
         'check Status of form
-        If Me.WindowState = FormWindowState.Maximized Then
-            ' The state is recorded after any relayout so that the next tick acts only on a
-            ' further change.
-            Windowstatus = FormWindowState.Maximized
-        ElseIf Me.WindowState = FormWindowState.Normal Then
-            Windowstatus = FormWindowState.Normal
-        ElseIf Me.WindowState = FormWindowState.Minimized Then
-            Windowstatus = FormWindowState.Minimized
-        End If
+        ' The state is recorded after any relayout so that the next tick acts only on a
+        ' further change.
+        Windowstatus = Me.WindowState
 
         Timer2.Enabled = True
     End Sub
