@@ -497,8 +497,7 @@ Module WorldTaekwondoWebserver
 			If DisplayType = 0 Then
 				Dim PanelRegular As pnlCourtFightRegular = TKW_MultipleMatches_scroll_public.Fight(PanelIndex)
 
-				Dim RoundWinRules As Boolean = (Rules = 1)
-				If RoundWinRules And InStr(Matchdata, "INTERMEDIATE") Then
+				If Rules = 1 And InStr(Matchdata, "INTERMEDIATE") Then
 					Dim HomeType As String = JSObj("attributes")("result")("homeType").ToString           'WIN or SCORE
 					Dim AwayType As String = JSObj("attributes")("result")("awayType").ToString           'WIN or SCORE
 					If HomeType = "WIN" Then
@@ -707,8 +706,7 @@ Module WorldTaekwondoWebserver
 				Dim PanelBO3 As pnlCourtFightBO3 = TKW_MultipleMatches_scroll_public.FightBO3(PanelIndex)
 
 
-				Dim RoundWinRules As Boolean = (Rules = 1)
-				If RoundWinRules And InStr(Matchdata, "INTERMEDIATE") Then
+				If Rules = 1 And InStr(Matchdata, "INTERMEDIATE") Then
 					Dim HomeType As String = JSObj("attributes")("result")("homeType").ToString           'WIN or SCORE
 					Dim AwayType As String = JSObj("attributes")("result")("awayType").ToString           'WIN or SCORE
 					If HomeType = "WIN" Then
@@ -730,7 +728,7 @@ Module WorldTaekwondoWebserver
 
 				End If
 
-				If RoundWinRules And InStr(Matchdata, "UNCONFIRMED") Then
+				If Rules = 1 And InStr(Matchdata, "UNCONFIRMED") Then
 					Return False
 				End If
 
