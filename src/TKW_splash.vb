@@ -43,8 +43,6 @@ LoadError:
         MsgBox(Str(Err.Number) + vbCrLf + Err.Description)
         Resume Next
     End Sub
-    Private Sub TKW_splash_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-    End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         On Error Resume Next
